@@ -1,0 +1,6 @@
+Partial Class BradaViaDS
+    Partial Class TScannerDataTable
+
+    End Class
+
+End Class
