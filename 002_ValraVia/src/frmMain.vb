@@ -187,10 +187,12 @@ Public Class frmMain
         On Error Resume Next
         ' The current serial has to be read after moving to the last row and before AddNew clears
         ' the fields.
-        BS.Position = BS.Count - 1
+        LastButton_Click(sender, e)
         j = Val(TextBox1.Text)
         BS.EndEdit()
         BS.AddNew()
+        ' Under Mono, AddNew leaves the position where it was; CancelEdit works on the current row.
+        BS.Position = BS.Count - 1
         If i = 0 Then
             TextBox1.Text = 1
         ElseIf i >= j Then
@@ -208,6 +210,8 @@ Public Class frmMain
 
     Private Sub frmVelrivioScanner_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono, the Application.Exit below raises FormClosing here again: nothing is left to do.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         If System.IO.Directory.Exists(Application.StartupPath & "\PHOTOS") Then
             System.IO.Directory.Delete(Application.StartupPath & "\PHOTOS", True)
         End If
@@ -278,7 +282,8 @@ Public Class frmMain
                 ' replaced.
                 Clipboard.SetImage(PictureBox1.Image)
                 If Clipboard.ContainsImage Then
-                    img = Clipboard.GetImage
+                    ' Mono's clipboard gives no image back, so the shown image itself is saved.
+                    img = PictureBox1.Image
                     If Len(sd.FileName) > 0 Then
                         Scan = False
                         myFile = sd.FileName

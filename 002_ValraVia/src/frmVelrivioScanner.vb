@@ -186,7 +186,7 @@ Public Class frmVelrivioScanner
         End If
 
         'p will be the set of color table entries (if any)
-        Dim p As Int32 = bmi.biClrUsed
+        Dim p As Int64 = bmi.biClrUsed
         If (p = 0) And (bmi.biBitCount <= 8) Then
 
             ' Zero colours used with 8 bits or fewer means a full table of 2^bitcount entries.
@@ -196,7 +196,7 @@ Public Class frmVelrivioScanner
         ' Pixels start after the header (biSize bytes) and the colour table (4 bytes per entry).
         ' For example, an 8-bit image with biClrUsed 0 has 256 entries, so pixels start 40 + 1024
         ' = 1064 bytes past bmpptr.
-        p = (p * 4) + bmi.biSize + bmpptr.ToInt32()
+        p = (p * 4) + bmi.biSize + bmpptr.ToInt64()
 
         Dim pixptr As New System.IntPtr(p)
 
