@@ -53,8 +53,7 @@ Namespace Global.CrystalDecisions.Windows.Forms
             End Get
             Set(ByVal value As Object)
                 source = value
-                Dim report As CrystalReports.Engine.ReportClass = TryCast(value, CrystalReports.Engine.ReportClass)
-                If report Is Nothing Then Return
+                Dim report As CrystalReports.Engine.ReportClass = CType(value, CrystalReports.Engine.ReportClass)
                 title.Text = report.ReportTitle
                 grid.Rows.Clear()
                 For Each row As DataRow In report.DataSource.Tables("TScanner").Rows

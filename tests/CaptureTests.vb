@@ -17,6 +17,14 @@ Public Class CaptureTests
         RunUntil(Function() window.Enabled)
     End Sub
 
+    ' The capture window showed the data screen again, whose Add then Save stores the capture.
+    Private Sub AssertSaveStores(ByVal screen As Global.frmMain, ByVal captured As Byte())
+        Assert.True(screen.Visible)
+        screen.AddButton.PerformClick()
+        screen.SaveButton.PerformClick()
+        Assert.Equal(captured, Stored().Rows(0)("SCAN3"))
+    End Sub
+
     <Fact>
     Public Sub AcquireShowsThePageAndWritesTheCapture()
         Dim window As frmVelrivioScanner = Scanner(Start())
@@ -47,17 +55,13 @@ Public Class CaptureTests
         Acquire(window)
         Dim saved As String = Path.Combine(Path.GetTempPath(), "bradavia-scan.png")
         File.Delete(saved)
-        Answer(file:=saved)
+        Answer(saved)
         window.ButtonXP3.PerformClick()
         Using image As Image = Image.FromFile(saved)
             Assert.Equal(Imaging.ImageFormat.Png, image.RawFormat)
             Assert.Equal(Color.Navy.ToArgb(), CType(image, Bitmap).GetPixel(30, 30).ToArgb())
         End Using
-        Answer(file:=Path.ChangeExtension(saved, ".xyz"))
-        Answer()
-        window.ButtonXP3.PerformClick()
-        Assert.Equal("Image Codec", LastDialog)
-        Assert.False(File.Exists(Path.ChangeExtension(saved, ".xyz")))
+        AssertUnknownFormatIsRefused(window.ButtonXP3)
     End Sub
 
     <Fact>
@@ -68,11 +72,8 @@ Public Class CaptureTests
         RunUntil(Function() File.Exists(Photo))
         Dim scanned As Byte() = File.ReadAllBytes(Photo)
         window.ButtonXP1.PerformClick()
-        Assert.True(screen.Visible)
         Assert.True(window.IsDisposed)
-        screen.AddButton.PerformClick()
-        screen.SaveButton.PerformClick()
-        Assert.Equal(scanned, Stored().Rows(0)("SCAN3"))
+        AssertSaveStores(screen, scanned)
     End Sub
 
     <Fact>
@@ -84,17 +85,14 @@ Public Class CaptureTests
         Assert.Equal(New Size(50, 30), window.PictureBox1.Image.Size)
         Dim captured As Byte() = File.ReadAllBytes(Photo)
         window.ButtonXP1.PerformClick()
-        Assert.True(screen.Visible)
-        screen.AddButton.PerformClick()
-        screen.SaveButton.PerformClick()
-        Assert.Equal(captured, Stored().Rows(0)("SCAN3"))
+        AssertSaveStores(screen, captured)
     End Sub
 
     <Fact>
     Public Sub WithNoFrameTheCameraSaysSoAndCapturesNothing()
         Environment.SetEnvironmentVariable("BRADAVIA_CAMERA_FRAME", Path.Combine(Folder, "no-frame.png"))
         Start().ButtonXP6.PerformClick()
-        Answer()
+        Answer(DialogResult.OK)
         OpenForm(Of frmVelrivioCamera).ButtonXP2.PerformClick()
         Assert.Equal("الكاميرا", LastDialog)
         Assert.False(File.Exists(Photo))

@@ -71,7 +71,7 @@ Public Class DataScreenTests
         Dim screen As Global.frmMain = Start()
         screen.AddButton.PerformClick()
         screen.TextBox2.Text = "A"
-        Answer(file:=Page)
+        Answer(Page)
         screen.ButtonXP5.PerformClick()
         screen.SaveButton.PerformClick()
         Dim row As DataRow = Stored().Rows.Cast(Of DataRow).Single()
@@ -132,7 +132,7 @@ Public Class DataScreenTests
         Assert.Equal("B2", Stored().Rows(1)("SCAN2"))
         Assert.Equal("2", screen.TextBox1.Text)
         ' A picture from the file picked with "...".
-        Answer(file:=Frame)
+        Answer(Frame)
         screen.ButtonXP5.PerformClick()
         screen.RadioButton4.Checked = True
         screen.ButtonXP3.PerformClick()
@@ -150,7 +150,7 @@ Public Class DataScreenTests
     Public Sub PickShowsThePictureAndMakesItTheOneToSave()
         Dim screen As Global.frmMain = Start()
         Scan = True
-        Answer(file:=Frame)
+        Answer(Frame)
         screen.ButtonXP5.PerformClick()
         Assert.False(Scan)
         Assert.Equal(Frame, myFile)
@@ -163,17 +163,13 @@ Public Class DataScreenTests
         screen.LastButton.PerformClick()
         Dim saved As String = Path.Combine(Path.GetTempPath(), "bradavia-saved.png")
         File.Delete(saved)
-        Answer(file:=saved)
+        Answer(saved)
         screen.ButtonXP4.PerformClick()
         Using image As Image = Image.FromFile(saved)
             Assert.Equal(Imaging.ImageFormat.Jpeg, image.RawFormat)
             Assert.Equal(New Size(60, 40), image.Size)
         End Using
-        Answer(file:=Path.ChangeExtension(saved, ".xyz"))
-        Answer()
-        screen.ButtonXP4.PerformClick()
-        Assert.Equal("Image Codec", LastDialog)
-        Assert.False(File.Exists(Path.ChangeExtension(saved, ".xyz")))
+        AssertUnknownFormatIsRefused(screen.ButtonXP4)
     End Sub
 
     <Fact>

@@ -63,23 +63,37 @@ Module Support
         Return table
     End Function
 
-    ' Answers the next modal dialog: a file dialog by choosing file, any other with result.
-    Sub Answer(Optional ByVal result As DialogResult = DialogResult.OK, Optional ByVal file As String = Nothing)
+    ' Answers the next modal dialogs in turn: a file dialog by choosing the file given (a String),
+    ' any other with the DialogResult given.
+    Sub Answer(ByVal ParamArray replies() As Object)
+        Dim pending As New Queue(Of Object)(replies)
+        Dim answered As Form = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(open) open.Modal)
-                                   If dialog Is Nothing Then Return
-                                   timer.Dispose()
+                                   If dialog Is Nothing OrElse dialog Is answered Then Return
+                                   answered = dialog
                                    LastDialog = dialog.Text
-                                   If file Is Nothing Then
-                                       dialog.DialogResult = result
+                                   Dim reply As Object = pending.Dequeue()
+                                   If pending.Count = 0 Then timer.Dispose()
+                                   If TypeOf reply Is DialogResult Then
+                                       dialog.DialogResult = CType(reply, DialogResult)
                                        Return
                                    End If
                                    Dim controls As List(Of Control) = AllControls(dialog)
-                                   controls.OfType(Of ComboBox).First(Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                   controls.OfType(Of ComboBox).First(Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(reply)
                                    controls.OfType(Of Button).First(Function(button) button.Text = "Save" OrElse button.Text = "Open").PerformClick()
                                End Sub
         timer.Start()
+    End Sub
+
+    ' Saving through button to a file of unknown extension says so and writes nothing.
+    Sub AssertUnknownFormatIsRefused(ByVal button As Button)
+        Dim unknown As String = Path.Combine(Path.GetTempPath(), "bradavia-saved.xyz")
+        Answer(unknown, DialogResult.OK)
+        button.PerformClick()
+        Assert.Equal("Image Codec", LastDialog)
+        Assert.False(File.Exists(unknown))
     End Sub
 
     Private Function AllControls(ByVal parent As Control) As List(Of Control)
