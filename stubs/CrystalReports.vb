@@ -43,6 +43,13 @@ Namespace Global.CrystalDecisions.Windows.Forms
             grid.Columns.Add("SCAN1", "مسلسل")
             grid.Columns.Add("SCAN2", "الاسم")
             grid.Columns.Add(New DataGridViewImageColumn With {.HeaderText = "الصورة", .ImageLayout = DataGridViewImageCellLayout.Zoom})
+            ' A row with no picture gets an empty cell, where Mono's image cell draws its "no image" mark.
+            AddHandler grid.CellPainting, Sub(sender As Object, e As DataGridViewCellPaintingEventArgs)
+                                              If e.ColumnIndex = 2 AndAlso e.RowIndex >= 0 AndAlso e.Value Is Nothing Then
+                                                  e.Paint(e.ClipBounds, DataGridViewPaintParts.All And Not DataGridViewPaintParts.ContentForeground)
+                                                  e.Handled = True
+                                              End If
+                                          End Sub
             Controls.Add(grid)
             Controls.Add(title)
         End Sub

@@ -31,10 +31,14 @@ Public Class DataScreenTests
         screen.LastButton.PerformClick()
         Assert.Equal("C", screen.TextBox2.Text)
         Assert.Equal(New Size(60, 40), screen.PictureBox1.Image.Size)
+        ' Row 2 and a new row have no picture: the one shown before must not stay.
         screen.PreviousButton.PerformClick()
         Assert.Equal("2", screen.TextBox1.Text)
+        Assert.Null(screen.PictureBox1.Image)
         screen.FirstButton.PerformClick()
         Assert.Equal("1", screen.TextBox1.Text)
+        screen.AddButton.PerformClick()
+        Assert.Null(screen.PictureBox1.Image)
     End Sub
 
     <Fact>

@@ -43,6 +43,8 @@ Public Class frmMain
             .TextBox1.Text = ds.Tables("TScanner").Rows(BS.Position).Item("SCAN1").ToString
             .TextBox2.Text = ds.Tables("TScanner").Rows(BS.Position).Item("SCAN2").ToString
             .PictureBox1.DataBindings.Add(New Binding("Image", BS, "SCAN3", True))
+            ' Mono's binding throws on a row with no picture and keeps the old one: cleared here.
+            If IsDBNull(ds.Tables("TScanner").Rows(BS.Position).Item("SCAN3")) Then .PictureBox1.Image = Nothing
         End With
     End Sub
     Private Sub FirstButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstButton.Click
@@ -193,6 +195,8 @@ Public Class frmMain
         BS.AddNew()
         ' Under Mono, AddNew leaves the position where it was; CancelEdit works on the current row.
         BS.Position = BS.Count - 1
+        ' Mono's binding keeps the last row's picture for the new row, which has none.
+        PictureBox1.Image = Nothing
         If i = 0 Then
             TextBox1.Text = 1
         ElseIf i >= j Then
