@@ -23,6 +23,10 @@ Public Class CaptureTests
         screen.AddButton.PerformClick()
         screen.SaveButton.PerformClick()
         Assert.Equal(captured, Stored().Rows(0)("SCAN3"))
+        ' The next record, with no new capture, is saved with no picture.
+        screen.AddButton.PerformClick()
+        screen.SaveButton.PerformClick()
+        Assert.True(Stored().Rows(1).IsNull("SCAN3"))
     End Sub
 
     <Fact>

@@ -84,6 +84,13 @@ Public Class DataScreenTests
         Assert.Equal(File.ReadAllBytes(Page), row("SCAN3"))
         Assert.Equal("1 من 1", screen.RecordLabel.Text)
         Assert.Equal("", myFile)
+        ' A serial already in the table saves nothing, and the user is told.
+        screen.AddButton.PerformClick()
+        screen.TextBox1.Text = "1"
+        Answer(DialogResult.OK)
+        screen.SaveButton.PerformClick()
+        Assert.Equal("حفظ بيانات", LastDialog)
+        Assert.Equal(1, Stored().Rows.Count)
     End Sub
 
     <Fact>
@@ -130,6 +137,10 @@ Public Class DataScreenTests
     Public Sub EditChangesTheNameOrThePicture()
         Dim screen As Global.frmMain = Seeded()
         screen.NextButton.PerformClick()
+        ' With no captured picture there is nothing to store, and the user is told.
+        Answer(DialogResult.OK)
+        screen.ButtonXP3.PerformClick()
+        Assert.Equal("تعديل بيانات", LastDialog)
         screen.RadioButton5.Checked = True
         screen.TextBox2.Text = "B2"
         screen.ButtonXP3.PerformClick()
@@ -154,6 +165,11 @@ Public Class DataScreenTests
     Public Sub PickShowsThePictureAndMakesItTheOneToSave()
         Dim screen As Global.frmMain = Start()
         Scan = True
+        ' A cancelled pick leaves the capture as the picture to save.
+        Answer(DialogResult.Cancel)
+        screen.ButtonXP5.PerformClick()
+        Assert.True(Scan)
+        Assert.Equal("", myFile)
         Answer(Frame)
         screen.ButtonXP5.PerformClick()
         Assert.False(Scan)
@@ -162,7 +178,7 @@ Public Class DataScreenTests
     End Sub
 
     <Fact>
-    Public Sub TheShownPictureIsSavedAsJpegUnlessTheFormatIsUnknown()
+    Public Sub TheShownPictureIsSavedInTheChosenFormatUnlessItIsUnknown()
         Dim screen As Global.frmMain = Seeded()
         screen.LastButton.PerformClick()
         Dim saved As String = Path.Combine(Path.GetTempPath(), "bradavia-saved.png")
@@ -170,7 +186,7 @@ Public Class DataScreenTests
         Answer(saved)
         screen.ButtonXP4.PerformClick()
         Using image As Image = Image.FromFile(saved)
-            Assert.Equal(Imaging.ImageFormat.Jpeg, image.RawFormat)
+            Assert.Equal(Imaging.ImageFormat.Png, image.RawFormat)
             Assert.Equal(New Size(60, 40), image.Size)
         End Using
         AssertUnknownFormatIsRefused(screen.ButtonXP4)

@@ -57,7 +57,8 @@ Public Module RSSModule
     ' Called from every repaint of the scanner window: a new scan (a packed DIB) is written once as
     ' the captured picture and shown in pic.
     Public Sub SaveScanToDatabase(ByVal picname As String, ByVal bminfo As IntPtr, ByVal pixdat As IntPtr, ByVal pic As PictureBox, ByVal frm As Form)
-        If bminfo = IntPtr.Zero OrElse bminfo = lastScan Then Return
+        ' A new window's first scan may lie where a freed one lay.
+        If bminfo = IntPtr.Zero OrElse (bminfo = lastScan AndAlso pic.Image IsNot Nothing) Then Return
         lastScan = bminfo
         Dim bmi As New BITMAPINFOHEADER
         Marshal.PtrToStructure(bminfo, bmi)

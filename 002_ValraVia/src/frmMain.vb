@@ -178,7 +178,10 @@ Public Class frmMain
             cnn.Close()
         End If
         cnn.Open()
+        Err.Clear()
         cmd.ExecuteNonQuery()
+        ' A failed insert, such as a serial already in the table, saves nothing: the user is told.
+        If Err.Number <> 0 Then MessageBox.Show(Err.Description, "حفظ بيانات", MessageBoxButtons.OK, MessageBoxIcon.Error)
         cnn.Close()
         RecordCount()
     End Sub
@@ -291,9 +294,10 @@ Public Class frmMain
                     If Len(sd.FileName) > 0 Then
                         Scan = False
                         myFile = sd.FileName
-                        ' The image is always written as JPEG, whatever extension or filter was
-                        ' chosen.
-                        img.Save(sd.FileName, ImageFormat.Jpeg)
+                        ' The image is written in the format of the chosen extension.
+                        For Each codec As ImageCodecInfo In ImageCodecInfo.GetImageEncoders()
+                            If codec.Clsid = renc Then img.Save(sd.FileName, codec, Nothing)
+                        Next
                     End If
                     Me.Cursor = Cursors.Default
                     myFile = ""
@@ -315,7 +319,7 @@ Public Class frmMain
             .DereferenceLinks = True
             .RestoreDirectory = True
             .Title = "اختيار صورة شخصية"
-            .ShowDialog()
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
             If Len(.FileName) > 0 Then
                 Scan = False
                 PictureBox1.Image = Image.FromFile(OpenFileDialog1.FileName)
@@ -333,7 +337,8 @@ Public Class frmMain
         ' Scan selects the source: the captured BradaVia.jpg, or the path ButtonXP5 stored in
         ' myFile.
         If Scan = True Then
-            PictureBox1.Image = Image.FromFile(Application.StartupPath & "\PHOTOS\BradaVia.jpg")
+            ' Read through a copy, so that the file is not held open and the reload can delete PHOTOS.
+            PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(Application.StartupPath & "\PHOTOS\BradaVia.jpg")))
             SaveDatabase(Application.StartupPath & "\PHOTOS\BradaVia.jpg")
         Else
             SaveDatabase(myFile)
@@ -343,9 +348,10 @@ Public Class frmMain
         ' Moves to the last row after the reload so the display is refreshed.
         LastButton_Click(sender, e)
         Me.Cursor = Cursors.Default
-        ' The paths are cleared so that a later save cannot reuse this image.
+        ' The picture source is cleared so that a later save cannot reuse this image.
         myimage = ""
         myFile = ""
+        Scan = False
     End Sub
 
     Private Sub ButtonXP6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonXP6.Click
@@ -413,7 +419,10 @@ Public Class frmMain
             cnn.Close()
         End If
         cnn.Open()
+        Err.Clear()
         cmd.ExecuteNonQuery()
+        ' A failed update, such as one with no picture to store, changes nothing: the user is told.
+        If Err.Number <> 0 Then MessageBox.Show(Err.Description, "تعديل بيانات", MessageBoxButtons.OK, MessageBoxIcon.Error)
         cnn.Close()
         frmMain_Load(sender, e)
         BS.Position = a

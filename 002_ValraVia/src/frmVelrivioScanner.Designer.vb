@@ -10,6 +10,8 @@ Partial Class frmVelrivioScanner
                 components.Dispose()
             End If
         End If
+        ' The last scan's DIB goes with the window.
+        GlobalFree(dibhand)
         MyBase.Dispose(disposing)
     End Sub
 

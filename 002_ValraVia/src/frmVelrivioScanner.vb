@@ -116,6 +116,8 @@ Public Class frmVelrivioScanner
                 ' This title becomes the suggested file name and the name passed to
                 ' SaveScanToDatabase.
                 Me.Text = "Photo" & i.ToString & "_" & io.ToString
+                ' The previous scan's DIB is released before the new one takes its place.
+                GlobalFree(Me.dibhand)
                 Me.dibhand = image
                 ' bmpptr and pixptr point into this locked DIB and are used by paint and save.
                 Me.bmpptr = GlobalLock(Me.dibhand)
@@ -172,7 +174,8 @@ Public Class frmVelrivioScanner
 
         Marshal.PtrToStructure(bmpptr, bmi)
 
-        bmprect.X = CInt(bmprect.Y = 0)
+        bmprect.X = 0
+        bmprect.Y = 0
 
         bmprect.Width = bmi.biWidth
         bmprect.Height = bmi.biHeight
@@ -236,8 +239,8 @@ Public Class frmVelrivioScanner
         status = GdipSaveImageToFile(gdipImage, sd.FileName, myCodecClsID, IntPtr.Zero)
         ' The native image is released before the saved file is loaded back.
         GdipDisposeImage(gdipImage)
-        Scan = False
-        Me.PictureBox1.Image = Image.FromFile(sd.FileName)
+        If status = 0 Then Scan = False
+        Me.PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(sd.FileName)))
         Return (status = 0)
     End Function
 
@@ -247,8 +250,8 @@ Public Class frmVelrivioScanner
         Dim hdc As IntPtr = e.Graphics.GetHdc()
         SetDIBitsToDevice( _
             hdc, 0, 0, _
-            0, 0, _
-            0, 0, 0, 0, _
+            bmprect.Width, bmprect.Height, _
+            0, 0, 0, bmprect.Height, _
             pixptr, bmpptr, 0)
 
 
