@@ -7,7 +7,7 @@ Public Class frmMain
     Private ds As New DataSet
     Private WithEvents BS As New BindingSource
     Private sFile As String
-    Dim a As Integer
+    Private savedPosition As Integer
 
     Private Sub RecordCount()
         On Error Resume Next
@@ -215,7 +215,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub frmVelrivioScanner_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
         ' Under Mono, the Application.Exit below raises FormClosing here again: nothing is left to do.
         If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
@@ -374,7 +374,7 @@ Public Class frmMain
         On Error Resume Next
         Dim sqlstr1 As String
         ' The position is kept because the reload below resets BS; it is restored afterwards.
-        a = BS.Position
+        savedPosition = BS.Position
 
         sqlstr1 = " Update TScanner SET  SCAN3 = @SCAN3 WHERE SCAN1 =@SCAN1"
         Dim cmd As OleDbCommand = New OleDbCommand
@@ -425,7 +425,7 @@ Public Class frmMain
         If Err.Number <> 0 Then MessageBox.Show(Err.Description, "تعديل بيانات", MessageBoxButtons.OK, MessageBoxIcon.Error)
         cnn.Close()
         frmMain_Load(sender, e)
-        BS.Position = a
+        BS.Position = savedPosition
         RecordCount()
 
 

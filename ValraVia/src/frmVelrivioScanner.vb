@@ -132,7 +132,7 @@ Public Class frmVelrivioScanner
 
     Private Sub ButtonXP2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonXP2.Click
         On Error Resume Next
-        frmVelrivioScanner1_Load(sender, e)
+        frmVelrivioScanner_Load(sender, e)
         tw.[Select]()
 
         ' The filter is added only once per scan. The form stays disabled until EndingScan removes
@@ -260,7 +260,7 @@ Public Class frmVelrivioScanner
 
     End Sub
 
-    Private Sub frmVelrivioScanner1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmVelrivioScanner_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         On Error Resume Next
         PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
 
