@@ -283,7 +283,7 @@ Public Class frmMain
             If Not GetCodecClsid(sd.FileName, renc) Then
 
                 MessageBox.Show("تنسيق الصورة غير معروف" & System.IO.Path.GetExtension(sd.FileName), "Image Codec", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ElseIf True Then
+            Else
                 Me.Cursor = Cursors.WaitCursor
                 ' The shown image goes through the clipboard, so any earlier clipboard content is
                 ' replaced.

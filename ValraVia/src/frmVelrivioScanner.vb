@@ -108,14 +108,11 @@ Public Class frmVelrivioScanner
                 pics = Me.tw.TransferPictures()
                 Me.EndingScan()
                 Me.tw.CloseSrc()
-                Dim i As Int32 = 1
-                Dim picIndex As Int32
-                ' picIndex is never set, so only the first transferred picture is shown.
-                Dim image As IntPtr = CType(pics.Item(picIndex), System.IntPtr)
-                Dim io As Int32 = 1
+                ' Only the first transferred picture is shown.
+                Dim image As IntPtr = CType(pics.Item(0), System.IntPtr)
                 ' This title becomes the suggested file name and the name passed to
                 ' SaveScanToDatabase.
-                Me.Text = "Photo" & i.ToString & "_" & io.ToString
+                Me.Text = "Photo1_1"
                 ' The previous scan's DIB is released before the new one takes its place.
                 GlobalFree(Me.dibhand)
                 Me.dibhand = image
@@ -193,7 +190,7 @@ Public Class frmVelrivioScanner
         If (p = 0) And (bmi.biBitCount <= 8) Then
 
             ' Zero colours used with 8 bits or fewer means a full table of 2^bitcount entries.
-            p = Int(1 * (Math.Pow(2, bmi.biBitCount)))
+            p = Int(Math.Pow(2, bmi.biBitCount))
 
         End If
         ' Pixels start after the header (biSize bytes) and the colour table (4 bytes per entry).
